@@ -42,8 +42,8 @@ Public Class frmCheck
             DataGridView2.Columns("personId").DisplayIndex = 1
             DataGridView2.Columns("ptName").DisplayIndex = 2
 
-            DataGridView2.Columns(0).HeaderText = "주민등록번호"
-            DataGridView2.Columns(1).HeaderText = "차트번호"
+            DataGridView2.Columns(0).HeaderText = "차트번호"
+            DataGridView2.Columns(1).HeaderText = "주민등록번호"
             DataGridView2.Columns(2).HeaderText = "이름"
 
             DataGridView2.RowsDefaultCellStyle.BackColor = Color.White
@@ -79,8 +79,8 @@ Public Class frmCheck
             DataGridView2.Columns("personId").DisplayIndex = 1
             DataGridView2.Columns("ptName").DisplayIndex = 2
 
-            DataGridView2.Columns(0).HeaderText = "주민등록번호"
-            DataGridView2.Columns(1).HeaderText = "차트번호"
+            DataGridView2.Columns(0).HeaderText = "차트번호"
+            DataGridView2.Columns(1).HeaderText = "주민등록번호"
             DataGridView2.Columns(2).HeaderText = "이름"
 
             DataGridView2.RowsDefaultCellStyle.BackColor = Color.White
@@ -115,8 +115,8 @@ Public Class frmCheck
             DataGridView2.Columns("personId").DisplayIndex = 1
             DataGridView2.Columns("ptName").DisplayIndex = 2
 
-            DataGridView2.Columns(0).HeaderText = "주민등록번호"
-            DataGridView2.Columns(1).HeaderText = "차트번호"
+            DataGridView2.Columns(0).HeaderText = "차트번호"
+            DataGridView2.Columns(1).HeaderText = "주민등록번호"
             DataGridView2.Columns(2).HeaderText = "이름"
 
             DataGridView2.RowsDefaultCellStyle.BackColor = Color.White
