@@ -17,7 +17,7 @@ Public Class JobTests
     ' a dialog still open after its action is closed, so that nothing modal hangs the test. Each
     ' dialog gets a timer of its own, since a timer does not tick again inside its own Tick.
     Private Shared Sub WhileOpen(start As Action, ParamArray onShown() As Action(Of Form))
-        Dim timers As New List(Of Timer), open As New List(Of Form), shown As Integer = 0
+        Dim timers As New List(Of Timer), open As New List(Of Form), shown As Integer = 0, failure As Exception = Nothing
         Dim watch As Action = Sub()
                                   If timers.Count = onShown.Length Then Return
                                   Dim t As New Timer With {.Interval = 50}
@@ -30,7 +30,11 @@ Public Class JobTests
                                                          open.Add(f)
                                                          shown += 1
                                                          watch()
-                                                         action(f)
+                                                         Try
+                                                             action(f)
+                                                         Catch ex As Exception
+                                                             failure = If(failure, ex)
+                                                         End Try
                                                          If f.Visible Then f.Close()
                                                          open.Remove(f)
                                                      End Sub
@@ -42,6 +46,8 @@ Public Class JobTests
         Finally
             timers.ForEach(Sub(t) t.Stop())
         End Try
+        ' An assertion that failed inside a dialog is thrown here, once the dialog has closed.
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
         Assert.Equal(onShown.Length, shown)
     End Sub
 
