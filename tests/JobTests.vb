@@ -51,13 +51,18 @@ Public Class JobTests
         Assert.Equal(onShown.Length, shown)
     End Sub
 
+    ' Raises a control's event through its protected On method, as the keyboard or mouse would.
+    Private Shared Sub Raise(control As Control, onEvent As String, e As EventArgs)
+        control.GetType().GetMethod(onEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control, {e})
+    End Sub
+
     Private Shared Sub PressEnter(box As Control)
-        box.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(box, {New KeyEventArgs(Keys.Enter)})
+        Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
     End Sub
 
     Private Shared Sub DoubleClickRow(grid As DataGridView, row As Integer)
         grid.CurrentCell = grid.Rows(row).Cells(0)
-        grid.GetType().GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellEventArgs(0, row)})
+        Raise(grid, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, row))
     End Sub
 
     ' Looks up by the given box and runs action on the open frmCheck.
