@@ -129,8 +129,10 @@ Public Class frmCheck
     End Sub
 
     Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
-        ' FullRowSelect with MultiSelect off leaves exactly one selected row. Cells are read by
-        ' column index, not by the display order set in Load.
+        ' FullRowSelect with MultiSelect off leaves one selected row, or none when the search found
+        ' nothing and the header is double-clicked. Cells are read by column index, not by the
+        ' display order set in Load.
+        If DataGridView1.SelectedRows.Count = 0 Then Exit Sub
         SolvivikScan.txtName.Text = DataGridView1.SelectedRows(0).Cells(2).Value.ToString
         SolvivikScan.txtChartNo.Text = DataGridView1.SelectedRows(0).Cells(1).Value.ToString
         SolvivikScan.txtPersonalId.Text = DataGridView1.SelectedRows(0).Cells(0).Value.ToString
@@ -144,6 +146,7 @@ Public Class frmCheck
     End Sub
 
     Private Sub DataGridView2_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView2.CellDoubleClick
+        If DataGridView2.SelectedRows.Count = 0 Then Exit Sub
         SolvivikScan.txtName.Text = DataGridView2.SelectedRows(0).Cells(2).Value.ToString
         ' In the lower grid, ptId goes to the chart number box and personId goes to the
         ' registration box.

@@ -51,9 +51,10 @@ Public Class JobTests
         Assert.Equal(onShown.Length, shown)
     End Sub
 
-    ' Raises a control's event through its protected On method, as the keyboard or mouse would.
-    Private Shared Sub Raise(control As Control, onEvent As String, e As EventArgs)
-        control.GetType().GetMethod(onEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control, {e})
+    ' Calls a method that is not public: a control's On method, as the keyboard or mouse would
+    ' raise its event, or a form's own handler.
+    Private Shared Sub Raise(target As Object, method As String, ParamArray args() As Object)
+        target.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, args)
     End Sub
 
     Private Shared Sub PressEnter(box As Control)
@@ -122,6 +123,16 @@ Public Class JobTests
         Lookup(main.txtName, "O'Brien", Sub(f) DoubleClickRow(f.DataGridView2, 0))
         AssertPatient("C1003", "750505", "O'Brien")
         Assert.Equal({False, False, True, False, False}, Pictures())
+    End Sub
+
+    <Fact>
+    Public Sub HeaderDoubleClickOnEmptyGridPicksNothing()
+        ' Windows raises CellDoubleClick with row -1 when a column header is double-clicked. Mono
+        ' raises nothing there, so the handlers are called as that event would call them.
+        Dim header = New DataGridViewCellEventArgs(0, -1)
+        Lookup(main.txtChartNo, "C9999", Sub(f) Raise(f, "DataGridView1_CellDoubleClick", f.DataGridView1, header))
+        Lookup(main.txtPersonalId, "920202", Sub(f) Raise(f, "DataGridView2_CellDoubleClick", f.DataGridView2, header))
+        Assert.True(main.txtChartNo.Enabled AndAlso main.txtPersonalId.Enabled AndAlso main.txtName.Enabled)
     End Sub
 
     <Fact>
