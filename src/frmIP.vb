@@ -1,6 +1,6 @@
 Public Class frmIP
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnOk.Click
+    Private Sub btnOk_Click(sender As Object, e As EventArgs) Handles btnOk.Click
         ' Surrounding spaces are dropped before the address is saved to user settings.
         My.Settings.strNewPath = Trim(txtIP.Text)
         Me.Close()
